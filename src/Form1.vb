@@ -64,7 +64,7 @@ Public Class Form1
         ' Variables are deleted first, while the list still holds the selection; the list is
         ' trimmed afterwards.
         For Each i As Object In lstVars.SelectedItems
-            Dim v As SolidEdgeFramework.variable = oApp.ActiveDocument.Variables.Item(i.ToString)
+            Dim v As SolidEdgeFramework.variable = oDoc.Variables.Item(i.ToString)
             v.Delete()
         Next i
         ' Walks backwards so RemoveAt does not shift the indices still to be checked.

@@ -24,8 +24,13 @@ Public Class Form1Tests
         Using form As Form1 = Load(app, "P=1", "Q=2", "R=3")
             form.lstVars.SetSelected(0, True)
             form.lstVars.SetSelected(2, True)
+            'The user activates another document with a same-named variable before pressing purge.
+            Dim other As New SolidEdgeFramework.SolidEdgeDocument
+            other.Variables.Add("P", "1")
+            app.Documents.Add(other)
             form.btnPurge.PerformClick()
-            Dim vars As SolidEdgeFramework.Variables = app.ActiveDocument.Variables
+            Assert.NotNull(other.Variables.Item("P"))
+            Dim vars As SolidEdgeFramework.Variables = app.Documents(0).Variables
             Assert.Null(vars.Item("P"))
             Assert.Null(vars.Item("R"))
             Assert.Equal({"Q"}, vars.Query("*", SolidEdgeConstants.VariableNameBy.seVariableNameBySystem, SolidEdgeConstants.VariableVarType.SeVariableVarTypeVariable).Select(Function(v) v.DisplayName))
