@@ -36,7 +36,7 @@ Public Class Form1
         oVars = oDoc.Variables
         lVars = oVars.Query("*", VariableNameBy.seVariableNameBySystem, VariableVarType.SeVariableVarTypeVariable)
         For Each v In lVars
-            If CInt(v.Type) = 1984425411 Then
+            If v.Type = 1984425411 Then
                 lName.Add(v.DisplayName)
                 lFormula.Add(v.Formula)
             End If
