@@ -26,15 +26,13 @@ Public Class Form1
         End If
         oDoc = oApp.ActiveDocument
 
-        Dim oVars As SolidEdgeFramework.Variables
         Dim lVars As SolidEdgeFramework.VariableList
         Dim v As SolidEdgeFramework.variable
         Dim vName As String = String.Empty
         Dim vFormula As String = String.Empty
         Dim blnFound As Boolean = False
 
-        oVars = oDoc.Variables
-        lVars = oVars.Query("*", VariableNameBy.seVariableNameBySystem, VariableVarType.SeVariableVarTypeVariable)
+        lVars = oDoc.Variables.Query("*", VariableNameBy.seVariableNameBySystem, VariableVarType.SeVariableVarTypeVariable)
         For Each v In lVars
             If v.Type = 1984425411 Then
                 lName.Add(v.DisplayName)
